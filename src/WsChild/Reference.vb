@@ -675,4 +675,82 @@ Namespace WsChild
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SendMailCompletedEventHandler(ByVal sender As Object, ByVal e As SendMailCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetFileDataCompletedEventHandler(ByVal sender As Object, ByVal e As SetFileDataCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetProjectInfoCompletedEventHandler(ByVal sender As Object, ByVal e As SetProjectInfoCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetCommonDirectoryCompletedEventHandler(ByVal sender As Object, ByVal e As SetCommonDirectoryCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetAccountCompletedEventHandler(ByVal sender As Object, ByVal e As SetAccountCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetDirAccountCompletedEventHandler(ByVal sender As Object, ByVal e As SetDirAccountCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetDirectoryCompletedEventHandler(ByVal sender As Object, ByVal e As SetDirectoryCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetDirectoryInfoCompletedEventHandler(ByVal sender As Object, ByVal e As SetDirectoryInfoCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetFileInfoCompletedEventHandler(ByVal sender As Object, ByVal e As SetFileInfoCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetFileReadCompletedEventHandler(ByVal sender As Object, ByVal e As SetFileReadCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetLicenceCompletedEventHandler(ByVal sender As Object, ByVal e As SetLicenceCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub RootOutCompletedEventHandler(ByVal sender As Object, ByVal e As RootOutCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub UserLoginCompletedEventHandler(ByVal sender As Object, ByVal e As UserLoginCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub UserLogoutCompletedEventHandler(ByVal sender As Object, ByVal e As UserLogoutCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub CompanyCreateCompletedEventHandler(ByVal sender As Object, ByVal e As CompanyCreateCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub DelAccountCompletedEventHandler(ByVal sender As Object, ByVal e As DelAccountCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub DeleteFileDataCompletedEventHandler(ByVal sender As Object, ByVal e As DeleteFileDataCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub ExUpdateCompletedEventHandler(ByVal sender As Object, ByVal e As ExUpdateCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub ExUserAddCompletedEventHandler(ByVal sender As Object, ByVal e As ExUserAddCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub ExUserDelCompletedEventHandler(ByVal sender As Object, ByVal e As ExUserDelCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub ExUserLoginCompletedEventHandler(ByVal sender As Object, ByVal e As ExUserLoginCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub ExUserLogoutCompletedEventHandler(ByVal sender As Object, ByVal e As ExUserLogoutCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub GetFileDataCompletedEventHandler(ByVal sender As Object, ByVal e As GetFileDataCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub GetJpgFileCompletedEventHandler(ByVal sender As Object, ByVal e As GetJpgFileCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub GetSessionCompletedEventHandler(ByVal sender As Object, ByVal e As GetSessionCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub GetDirAccountCompletedEventHandler(ByVal sender As Object, ByVal e As GetDirAccountCompletedEventArgs)
 End Namespace

@@ -455,4 +455,22 @@ Namespace WsFile
             End Get
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SaveFileCompletedEventHandler(ByVal sender As Object, ByVal e As SaveFileCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SaveFileToOrgCompletedEventHandler(ByVal sender As Object, ByVal e As SaveFileToOrgCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub SetJpgDataCompletedEventHandler(ByVal sender As Object, ByVal e As SetJpgDataCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub DeleteFileFromOrgCompletedEventHandler(ByVal sender As Object, ByVal e As DeleteFileFromOrgCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub GetFileFromOrgCompletedEventHandler(ByVal sender As Object, ByVal e As GetFileFromOrgCompletedEventArgs)
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.42")>  _
+    Public Delegate Sub GetJpgFileCompletedEventHandler(ByVal sender As Object, ByVal e As GetJpgFileCompletedEventArgs)
 End Namespace
