@@ -123,6 +123,8 @@ Public Class FormLoginHelp
         ' method returns 0 with no placeholder and the button state unchanged.
         Try
             aryername = currentUser.GetSubKeyNames
+            ' Sorted as Windows lists them, organization IDs before "User"; Mono keeps folder order.
+            Array.Sort(aryername)
         Catch ex As Exception
             Return 0
         End Try

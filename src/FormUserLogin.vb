@@ -7,7 +7,7 @@ Public Class FormUserLogin
     Private Sub FormUserLogin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ReadUserInfo()
         ' With no organization registered on this terminal, registration comes first.
-        If OrgID = "" Then
+        If OrgServer = "" Then
             Dim frm As New FormUserReg
             frm.ShowDialog()
             ReadUserInfo()
