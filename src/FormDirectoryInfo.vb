@@ -57,9 +57,9 @@ Public Class FormDirectoryInfo
             lblUser.Text = UserName
         Else
             Dim dtrList() As DataRow
-            ' With no project, rows are chosen by user id, not folder id.
+            ' With no project, the folder comes from the user's own folders.
             If ProjectId = "" Then
-                dtrList = DtFile.Tables("T_DIR_USER").Select("USER_ID like '" & UserId & "'")
+                dtrList = DtFile.Tables("T_DIR_USER").Select("DIR_ID like '" & strDirId & "'")
             Else
                 dtrList = DtFile.Tables("T_DIRECTORY").Select("DIR_ID like '" & strDirId & "'")
             End If

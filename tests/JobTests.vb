@@ -53,7 +53,8 @@ Public Class JobTests
                 LoginWindow.Show()
                 LoginWindow.BtHelp.PerformClick()
                 Dim help As FormLoginHelp = FormLoginHelp.Instance
-                help.CbxCompany.SelectedItem = help.CbxCompany.Items.Cast(Of String).First(Function(i) i.StartsWith("1002:"))
+                Assert.Equal({"選択してください", "1001:フェンノ商事", "1002:ノース研究所"}, help.CbxCompany.Items.Cast(Of String))
+                help.CbxCompany.SelectedIndex = 2
                 Assert.Equal("ノース研究所", LoginWindow.lblOrg.Text)
                 Assert.Equal("1002", GetSetting("FennoNex", "User", "OrgID", ""))
                 Assert.EndsWith("/1002/Mxuser/WsCom.asmx", ws.Url)
@@ -201,7 +202,6 @@ Public Class JobTests
     Public Sub Job13_DirectoryInfoSavesAddsAChildAndSetsMembers()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
-                win.ComboBox1.SelectedIndex = 1
                 ClickNode(win, "議事録")
                 Answer(Sub() win.btDirectory.PerformClick(),
                        Use(Of FormDirectoryInfo)(Sub(f)
@@ -210,6 +210,7 @@ Public Class JobTests
                                                      f.Button1.PerformClick()
                                                  End Sub))
                 Assert.Equal("会議の記録", DtFile.Tables("T_DIRECTORY").Select("DIR_NAME = '議事録'")(0)("DIR_DESCRIPTION"))
+                win.ComboBox1.SelectedIndex = 1
                 ClickNode(win, "議事録")
 
                 Answer(Sub() win.btDirectory.PerformClick(),
