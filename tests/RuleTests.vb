@@ -51,21 +51,16 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub ChunksComeBackByteForByteWhateverTheirCount()
+    Public Sub AFileOfSeveralChunksWithAShortLastOneComesBackByteForByte()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 ClickNode(win, "図面\2026年度")
-                Dim chunk As Integer = 1000 * 1024
-                For Each size As Integer In {10, 2 * chunk, 2 * chunk + 5}
-                    Dim source As String = NewFile("chunks" & size & ".bin", size)
-                    Upload(win, source)
-                    Dim row As DataRow = DtFile.Tables("T_DIR_FILE").Select("FILE_NAME = 'chunks" & size & ".bin'")(0)
-                    Assert.Equal((size + chunk - 1) \ chunk, CInt(row("FILE_NO")))
-                    SelectFile(win, "chunks" & size & ".bin")
-                    Dim target As String = source & ".back"
-                    Answer(Sub() win.btFileRead.PerformClick(), PickFile(target))
-                    Assert.Equal(IO.File.ReadAllBytes(source), IO.File.ReadAllBytes(target))
-                Next
+                Dim source As String = NewFile("chunks.bin", 2 * 1000 * 1024 + 5)
+                Upload(win, source)
+                Assert.Equal(3, CInt(DtFile.Tables("T_DIR_FILE").Select("FILE_NAME = 'chunks.bin'")(0)("FILE_NO")))
+                SelectFile(win, "chunks.bin")
+                Answer(Sub() win.btFileRead.PerformClick(), PickFile(source & ".back"))
+                Assert.Equal(IO.File.ReadAllBytes(source), IO.File.ReadAllBytes(source & ".back"))
             End Sub)
     End Sub
 

@@ -74,19 +74,12 @@ Public Module StubServer
         Else
             Data.ReadXml(Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("seed.xml"), XmlReadMode.IgnoreSchema)
         End If
-        For Each t As DataTable In Data.Tables
-            For Each r As DataRow In t.Rows
-                For Each c As DataColumn In t.Columns
-                    If r(c) Is DBNull.Value Then r(c) = ""
-                Next
-            Next
-        Next
         BaseUrl = "http://localhost:" & port
         Dim listener As New HttpListener
         listener.Prefixes.Add(BaseUrl & "/")
         listener.Start()
-        Dim t2 As New Thread(Sub() Serve(listener)) With {.IsBackground = True}
-        t2.Start()
+        Dim server As New Thread(Sub() Serve(listener)) With {.IsBackground = True}
+        server.Start()
     End Sub
 
     Private Sub Serve(ByVal listener As HttpListener)
@@ -139,10 +132,7 @@ Public Module StubServer
         For Each n As XmlNode In method.ChildNodes
             If TypeOf n Is XmlElement Then args(n.LocalName) = n
         Next
-        Dim result As Object
-        SyncLock Data
-            result = Invoke(method.LocalName, args, org, Sessions(sid))
-        End SyncLock
+        Dim result As Object = Invoke(method.LocalName, args, org, Sessions(sid))
         ctx.Response.ContentType = "text/xml; charset=utf-8"
         Return Envelope(Sub(w)
                             w.WriteStartElement(method.LocalName & "Response", Tempuri)
