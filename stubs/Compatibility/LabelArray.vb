@@ -2,7 +2,6 @@
 ' library, which can't be had here: it holds the labels that FormUserReg's designer gives it, by
 ' their index.
 Imports System.ComponentModel
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 
