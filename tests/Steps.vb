@@ -29,7 +29,7 @@ Public Module Steps
         Dim nodes As TreeNodeCollection = win.TreeView1.Nodes
         Dim node As TreeNode = Nothing
         For Each name As String In path.Split("\"c)
-            node = nodes(nodes.IndexOfKey(nodes.Cast(Of TreeNode).First(Function(n) n.Text = name).Name))
+            node = nodes.Cast(Of TreeNode).First(Function(n) n.Text = name)
             nodes = node.Nodes
         Next
         Raise(win.TreeView1, "OnAfterSelect", New TreeViewEventArgs(node, TreeViewAction.ByMouse))
