@@ -206,7 +206,7 @@ Public Module StubServer
 
             ' Organization server: registration and login
             Case "ExUserAdd"
-                Dim account As DataRow = Find("T_ACCOUNT", Function(r) r("ORG_ID") = org AndAlso r("USER_ID") = arg("unam"))
+                Dim account As DataRow = FindAccount(org, arg("unam"))
                 If account Is Nothing OrElse account("PASSWORD") <> arg("pw") Then Return "1"
                 If Find("T_TERMINAL", Function(r) r("ORG_ID") = org AndAlso r("MAC") = arg("mac")) Is Nothing Then
                     If FindAll("T_TERMINAL", Function(r) r("ORG_ID") = org).Count >= CInt(Find("Comp", Function(r) r("ORG_ID") = org)("USER_NO")) Then Return "2"
@@ -215,7 +215,7 @@ Public Module StubServer
                 End If
                 Return account("NAME")
             Case "ExUserLogin"
-                Dim account As DataRow = Find("T_ACCOUNT", Function(r) r("ORG_ID") = org AndAlso r("USER_ID") = arg("unam"))
+                Dim account As DataRow = FindAccount(org, arg("unam"))
                 If account Is Nothing OrElse account("PASSWORD") <> arg("upw") Then Return New DataSet("Error")
                 s.Org = org
                 s.User = account("USER_ID")
@@ -234,7 +234,7 @@ Public Module StubServer
         ' Organization server: the calls of a logged-in session
         If s.User Is Nothing Then Throw New Exception("Error: the session is not logged in")
         org = s.Org
-        Dim user As DataRow = Find("T_ACCOUNT", Function(r) r("ORG_ID") = org AndAlso r("USER_ID") = s.User)
+        Dim user As DataRow = FindAccount(org, s.User)
         If user Is Nothing Then Throw New Exception("Error: the account was deleted")
         Dim now As String = DateTime.Now.ToString("yyyy/MM/dd HH:mm:ss")
 
@@ -328,11 +328,11 @@ Public Module StubServer
                 Return Save()
             Case "SetAccount"
                 If arg("uname") = "" Then Return "Error: no user ID"
-                If Find("T_ACCOUNT", Function(r) r("ORG_ID") = org AndAlso r("USER_ID") = arg("uname")) IsNot Nothing Then Return "Error: the user ID is taken"
+                If FindAccount(org, arg("uname")) IsNot Nothing Then Return "Error: the user ID is taken"
                 Data.Tables("T_ACCOUNT").Rows.Add(org, arg("uname"), MDString(arg("pw")), Trim(arg("n1") & " " & arg("n2")), arg("role"))
                 Return Save()
             Case "DelAccount"
-                row = Find("T_ACCOUNT", Function(r) r("ORG_ID") = org AndAlso r("USER_ID") = arg("uid"))
+                row = FindAccount(org, arg("uid"))
                 If row Is Nothing Then Return "Error: no such user"
                 For Each m As DataRow In FindAll("T_MEMBER", Function(x) x("ORG_ID") = org AndAlso x("USER_ID") = arg("uid"))
                     m.Delete()
@@ -341,6 +341,10 @@ Public Module StubServer
                 Return Save()
         End Select
         Throw New Exception("Error: the stand-in server does not serve " & method)
+    End Function
+
+    Private Function FindAccount(ByVal org As String, ByVal userId As String) As DataRow
+        Return Find("T_ACCOUNT", Function(r) r("ORG_ID") = org AndAlso r("USER_ID") = userId)
     End Function
 
     Private Function IsMember(ByVal org As String, ByVal dirId As String, ByVal userId As String) As Boolean
