@@ -202,6 +202,8 @@ Public Class FormLoginHelp
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim frm As New FormUserReg
         frm.ShowDialog()
+        ReadUserInfo()
+        FormUserLogin.lblOrg.Text = OrganizationName
     End Sub
 
     Private Sub btChiket_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btChiket.Click

@@ -59,6 +59,10 @@ Public Class JobTests
                 Assert.Equal("1002", GetSetting("FennoNex", "User", "OrgID", ""))
                 Assert.EndsWith("/1002/Mxuser/WsCom.asmx", ws.Url)
                 Answer(Sub() help.Button1.PerformClick(), Use(Of FormUserReg)(Sub(reg) reg.Close()))
+                Assert.Equal("ノース研究所", LoginWindow.lblOrg.Text)
+                help.CbxCompany.SelectedIndex = 1
+                Answer(Sub() help.Button1.PerformClick(), Use(Of FormUserReg)(Sub(reg) Register("1002", "admin", "north123", reg)))
+                Assert.Equal("ノース研究所", LoginWindow.lblOrg.Text)
             End Sub)
     End Sub
 

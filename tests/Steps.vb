@@ -3,9 +3,14 @@
 ''' </summary>
 Public Module Steps
 
-    Public Sub Register(ByVal org As String, ByVal id As String, ByVal password As String)
-        Dim reg As New FormUserReg
-        reg.Show()
+    ''' <summary>
+    ''' Registers org in reg, a registration window the program opened, or else in a new one.
+    ''' </summary>
+    Public Sub Register(ByVal org As String, ByVal id As String, ByVal password As String, Optional ByVal reg As FormUserReg = Nothing)
+        If reg Is Nothing Then
+            reg = New FormUserReg
+            reg.Show()
+        End If
         reg.txtComp.Text = org
         reg.txtId.Text = id
         reg.txtPassword.Text = password
