@@ -55,6 +55,8 @@ Public Class FormDirectoryInfo
             Me.Text = "FennoNex(ディレクトリ新規登録）"
             Me.Button1.Text = "新規登録"
             lblUser.Text = UserName
+            ' Members are set once the directory exists; no account list is loaded for a new one.
+            Button3.Enabled = False
         Else
             Dim dtrList() As DataRow
             ' With no project, the folder comes from the user's own folders.

@@ -238,6 +238,7 @@ Public Class JobTests
                 Dim win As FormWin = Login("admin", "admin123")
                 Answer(Sub() win.btTopDir.PerformClick(),
                        Use(Of FormDirectoryInfo)(Sub(f)
+                                                     f.Button3.PerformClick()
                                                      f.txtDirName.Text = "共有"
                                                      f.Button1.PerformClick()
                                                  End Sub))
