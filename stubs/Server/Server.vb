@@ -91,6 +91,7 @@ Public Module StubServer
                 body = Handle(ctx)
             Catch ex As Exception
                 ctx.Response.StatusCode = 500
+                ctx.Response.ContentType = "text/xml; charset=utf-8"
                 body = Envelope(Sub(w)
                                     w.WriteStartElement("soap", "Fault", SoapNs)
                                     w.WriteElementString("faultcode", "soap:Server")
