@@ -48,6 +48,7 @@ Public Class FormWin
                 strPath = .FileName
             Else
                 MessageBox.Show("ファイルを指定してください", "Error")
+                ProgressBar1.Visible = False
                 Exit Sub
             End If
         End With
@@ -255,6 +256,7 @@ Public Class FormWin
                 fPath = .FileName
             Else
                 MessageBox.Show("ファイルを指定してください", "Error")
+                ProgressBar1.Visible = False
                 Exit Sub
             End If
         End With
@@ -302,6 +304,13 @@ Public Class FormWin
             fs2.Write(ReadBuf, 0, iLen)
             ProgressBar1.Value = iCnt + 1
 
+        Catch ex As Exception
+            ' A chunk that can't be fetched leaves no partial file behind and is not recorded as read.
+            fs2.Close()
+            System.IO.File.Delete(fPath)
+            ProgressBar1.Visible = False
+            MsgBox("ファイル読込でエラーが発生しました。" & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, "FennoNex (確認)")
+            Exit Sub
         Finally
             If Not fs2 Is Nothing Then
                 DirectCast(fs2, IDisposable).Dispose()
@@ -384,8 +393,8 @@ Public Class FormWin
         ' the columns but keeps the sorter.
         ListView1.ListViewItemSorter = listViewItemSorter
 
-        ' DataToListbox restores DirectoryId after resetting the combo box, so the check below
-        ' sees the value left by the tree build.
+        ' DataToTreeView and DataToListbox put DirectoryId back, so the check below sees the
+        ' user's selection, none at load.
         DataToListbox()
         'FileView更新
         If ModuleCommon.DirectoryId <> "" Then
@@ -442,6 +451,8 @@ Public Class FormWin
     End Sub
     'ツリービューの表示
     Private Sub DataToTreeView()
+        ' CreateNode overwrites DirectoryId as it walks, so the user's choice is put back after it.
+        Dim strDirId As String = ModuleCommon.DirectoryId
         Try
             TreeView1.Nodes.Clear()
 
@@ -451,6 +462,7 @@ Public Class FormWin
         Catch ex As Exception
             lblStatus.Text = "エラーが発生しました！" & ex.Message
         End Try
+        ModuleCommon.DirectoryId = strDirId
 
     End Sub
 
@@ -459,6 +471,7 @@ Public Class FormWin
         Dim dr As DataRow
         Dim i As Integer
         Dim strDirPath As String
+        Dim iSel As Integer = 0
 
         ComboBox1.Items.Clear()
         ComboBox1.Items.Insert(0, "プロジェクトを選択してください(簡単モード)")
@@ -466,14 +479,16 @@ Public Class FormWin
             dr = ModuleCommon.DtFile.Tables("T_PROJECT").Rows(i)
             ComboBox1.Items.Insert(i + 1, dr("PROJECT_NAME").ToString)
             strDirPath = dr("PROJECT_ID").ToString
-
+            If strDirPath = ModuleCommon.ProjectId Then iSel = i + 1
         Next
         strDirPath = ModuleCommon.DirectoryId
-        ' Setting SelectedIndex raises ComboBox1_SelectedIndexChanged, which clears DirectoryId
-        ' and ProjectId, so DirectoryId is saved before and restored after it; ProjectId stays
-        ' cleared.
-        ComboBox1.SelectedIndex = 0
+        Dim strLabel As String = lblDirPath.Text
+        ' Setting SelectedIndex raises ComboBox1_SelectedIndexChanged, which chooses the current
+        ' project again or, for the prompt, clears DirectoryId and ProjectId, so DirectoryId and
+        ' its path label are saved before and restored after it.
+        ComboBox1.SelectedIndex = iSel
         ModuleCommon.DirectoryId = strDirPath
+        lblDirPath.Text = strLabel
     End Sub
 
     'ツリー構造の作成
@@ -494,8 +509,8 @@ Public Class FormWin
             treeNode = New TreeNode()
             treeNode.Text = Rows(i)("DIR_NAME").ToString
             treeNode.Name = Rows(i)("DIR_ID").ToString
-            ' DirectoryId is overwritten with every node visited, so after a tree build it holds
-            ' the id of the last row walked, not a user selection.
+            ' DirectoryId is overwritten with every node visited; DataToTreeView restores the
+            ' user's selection after the build.
             ModuleCommon.DirectoryId = treeNode.Name
             If ModuleCommon.ProjectId <> "" Then
                 pId = Rows(i)("PROJECT_ID").ToString
@@ -649,6 +664,9 @@ Public Class FormWin
         If rsel = -1 Then
             ModuleCommon.DirectoryId = ""
             ModuleCommon.ProjectId = ""
+            DataToTreeView()
+            ListView1.Items.Clear()
+            lblDirPath.Text = ""
         Else
             dr = ModuleCommon.DtFile.Tables("T_PROJECT").Rows(rsel)
             ModuleCommon.ProjectId = dr("PROJECT_ID").ToString

@@ -118,12 +118,14 @@ Public Class JobTests
     Public Sub Job08_UploadAddsTheFileAndCountsItsBytes()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
+                Answer(Sub() win.btFileUp.PerformClick(), Says("ディレクトリが選択されていません"))
+                win.ComboBox1.SelectedIndex = 1
+                Answer(Sub() win.btFileUp.PerformClick(), Says("ディレクトリが選択されていません"))
                 ClickNode(win, "議事録")
                 Dim before As Long = CLng(DtFile.Tables("FILELENGTH").Rows(0)(0))
                 Upload(win, NewFile("minutes.doc", 1500))
                 Assert.Contains("minutes.doc", FileNames(win))
                 Assert.Equal(before + 1500, CLng(DtFile.Tables("FILELENGTH").Rows(0)(0)))
-                win.ComboBox1.SelectedIndex = 1
                 win.ComboBox1.SelectedIndex = 0
                 Answer(Sub() win.btFileUp.PerformClick(), Says("ディレクトリが選択されていません"))
             End Sub)
@@ -140,6 +142,11 @@ Public Class JobTests
                 Dim target As String = IO.Path.Combine(IO.Path.GetDirectoryName(source), "copy.pdf")
                 Answer(Sub() win.btFileRead.PerformClick(), PickFile(target))
                 Assert.Equal(IO.File.ReadAllBytes(source), IO.File.ReadAllBytes(target))
+                Dim store As New WsFile.WsCom With {.Url = ExData & "/Mxuser/WsCom.asmx"}
+                store.DeleteFileFromOrg(FileId, 1, OrgID)
+                Answer(Sub() win.btFileRead.PerformClick(), PickFile(target & ".lost"), Says("ファイル読込でエラーが発生しました。"))
+                Assert.False(IO.File.Exists(target & ".lost"))
+                Assert.False(win.ProgressBar1.Visible)
                 SelectFile(win, "report.pdf")
                 win.ListView1.SelectedItems(0).Selected = False
                 Answer(Sub() win.btFileRead.PerformClick(), Says("ファイルを選択してください"))
@@ -164,6 +171,7 @@ Public Class JobTests
     Public Sub Job11_FileInfoIsSavedByItsCreatorOnly()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
+                win.ComboBox1.SelectedIndex = 1
                 ClickNode(win, "図面")
                 Upload(win, NewFile("plan.dwg", 300))
                 SelectFile(win, "plan.dwg")
@@ -175,6 +183,7 @@ Public Class JobTests
                                                 f.Button1.PerformClick()
                                             End Sub))
                 Assert.Equal("一階平面図", DtFile.Tables("T_DIR_FILE").Select("FILE_NAME = 'plan.dwg'")(0)("FILE_DESCRIPTION"))
+                Assert.Equal("1", ProjectId)
                 win.Close()
 
                 win = Login("user", "user123")
