@@ -36,8 +36,12 @@ Public Class FormLoginHelp
             Try
                 ''レジストリを削除
                 DeleteSetting("FennoNex")
+            Catch ex As ArgumentException
+                ' Nothing is registered yet.
             Catch ex As Exception
                 'グループポリシーのため
+                MsgBox("端末情報の初期化に失敗しました。" & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "FennoNex (確認)")
+                Exit Sub
             End Try
 
             ' End stops the process at once, so the next start finds no stored registration.
@@ -83,7 +87,11 @@ Public Class FormLoginHelp
                     ' Only the selected organization's section is removed, while the "User"
                     ' section stays.
                     DeleteSetting("FennoNex", OrgID)
+                Catch ex As ArgumentException
+                    ' The section is already gone.
                 Catch ex As Exception
+                    MsgBox("端末情報の初期化に失敗しました。" & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "FennoNex (確認)")
+                    Exit Sub
                 End Try
                 ' When the removed organization was the first one listed, the saved default moves
                 ' to the last one listed.
@@ -123,7 +131,8 @@ Public Class FormLoginHelp
         ' method returns 0 with no placeholder and the button state unchanged.
         Try
             aryername = currentUser.GetSubKeyNames
-            ' Sorted as Windows lists them, organization IDs before "User"; Mono keeps folder order.
+            currentUser.Close()
+            ' Sorted as Windows lists them; Mono keeps folder order.
             Array.Sort(aryername)
         Catch ex As Exception
             Return 0
@@ -135,9 +144,8 @@ Public Class FormLoginHelp
         For i = 0 To aryername.Length - 1
             SubKeyName = aryername(i).ToString
             If SubKeyName <> "User" Then
-                ' FirstOrgID is set only when the subkey at index 0 is an organization rather than
-                ' "User".
-                If i = 0 Then FirstOrgID = SubKeyName
+                ' FirstOrgID is the first organization listed, whether or not "User" comes first.
+                If FirstOrgID = "" Then FirstOrgID = SubKeyName
                 LastOrgID = SubKeyName
                 ''スペース対応
                 OrgName = GetSetting("FennoNex", SubKeyName.Trim(), "OrgName", "None")
