@@ -8,7 +8,7 @@ Public Class JobTests
     End Function
 
     <Fact>
-    Public Sub Job01_LoginWindowShowsTheOrganizationOrRegistrationFirst()
+    Public Sub LoginWindowShowsTheOrganizationOrRegistrationFirst()
         Run(Sub()
                 DeleteSetting("FennoNex")
                 Answer(Sub() LoginWindow.Show(), Use(Of FormUserReg)(Sub(reg) reg.Close()))
@@ -21,7 +21,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_RegistrationSavesTheOrganization()
+    Public Sub RegistrationSavesTheOrganization()
         Run(Sub()
                 Register("1002", "admin", "north123")
                 Assert.Equal("1002", GetSetting("FennoNex", "User", "OrgID", ""))
@@ -32,7 +32,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_LogInOpensTheMainWindowWithTheSession()
+    Public Sub LogInOpensTheMainWindowWithTheSession()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 Assert.Equal("admin", UserId)
@@ -46,7 +46,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_SettingsSwitchTheOrganizationAndOpenRegistration()
+    Public Sub SettingsSwitchTheOrganizationAndOpenRegistration()
         Run(Sub()
                 Register("1002", "admin", "north123")
                 Register("1001", "admin", "admin123")
@@ -67,7 +67,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_MainWindowShowsProjectsDirectoriesAndDisk()
+    Public Sub MainWindowShowsProjectsDirectoriesAndDisk()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 Assert.Contains("設計資料", win.ComboBox1.Items.Cast(Of String))
@@ -81,7 +81,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_ChoosingAProjectShowsItsDirectories()
+    Public Sub ChoosingAProjectShowsItsDirectories()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 win.ComboBox1.SelectedIndex = 1
@@ -93,7 +93,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_ChoosingADirectoryListsItsFilesAndHeadersSort()
+    Public Sub ChoosingADirectoryListsItsFilesAndHeadersSort()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 ClickNode(win, "図面\2026年度")
@@ -115,7 +115,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_UploadAddsTheFileAndCountsItsBytes()
+    Public Sub UploadAddsTheFileAndCountsItsBytes()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 Answer(Sub() win.btFileUp.PerformClick(), Says("ディレクトリが選択されていません"))
@@ -132,7 +132,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_DownloadWritesTheSameBytes()
+    Public Sub DownloadWritesTheSameBytes()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 ClickNode(win, "議事録")
@@ -154,7 +154,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_DeleteRemovesTheFileAndItsBytes()
+    Public Sub DeleteRemovesTheFileAndItsBytes()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 ClickNode(win, "議事録")
@@ -168,7 +168,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_FileInfoIsSavedByItsCreatorOnly()
+    Public Sub FileInfoIsSavedByItsCreatorOnly()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 win.ComboBox1.SelectedIndex = 1
@@ -197,7 +197,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_ProjectInfoIsSaved()
+    Public Sub ProjectInfoIsSaved()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 win.ComboBox1.SelectedIndex = 1
@@ -212,7 +212,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_DirectoryInfoSavesAddsAChildAndSetsMembers()
+    Public Sub DirectoryInfoSavesAddsAChildAndSetsMembers()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 ClickNode(win, "議事録")
@@ -242,7 +242,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job14_AdminAddsATopDirectory()
+    Public Sub AdminAddsATopDirectory()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 Answer(Sub() win.btTopDir.PerformClick(),
@@ -256,7 +256,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job15_AdminAddsAUserWhoCanLogInAndDeletesThem()
+    Public Sub AdminAddsAUserWhoCanLogInAndDeletesThem()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 Answer(Sub() win.btUser.PerformClick(),
@@ -286,7 +286,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job16_AdminOpensTheManagementPage()
+    Public Sub AdminOpensTheManagementPage()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 Dim before As DataSet = DtFile
@@ -297,7 +297,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job17_SiteInfoShowsTheLicenceAndSavesChanges()
+    Public Sub SiteInfoShowsTheLicenceAndSavesChanges()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 Answer(Sub() win.サイト情報ToolStripMenuItem.PerformClick(),
@@ -318,7 +318,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job18_LogOffEndsTheSessionAndALaterCheckClosesTheWindow()
+    Public Sub LogOffEndsTheSessionAndALaterCheckClosesTheWindow()
         Run(Sub()
                 Dim win As FormWin = Login("admin", "admin123")
                 win.Button1.PerformClick()
