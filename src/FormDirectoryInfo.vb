@@ -41,11 +41,8 @@ Public Class FormDirectoryInfo
     Private Sub FormDirectoryInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim k As Integer
         Dim dtr As DataRow
-        Dim b As Boolean
-        Dim a, d, c As String
-        Dim e1, k1 As Integer
-        Dim strName, strFlg, strUserId As String
-        a = "" : d = "" : k1 = 0 : e1 = 0
+        Dim bChecked As Boolean
+        Dim strName, strFlg As String
         If FlgAdmin = False Then
             Button1.Enabled = False
             Button2.Enabled = False
@@ -78,48 +75,38 @@ Public Class FormDirectoryInfo
             Me.CheckedListBox1.Items.Clear()
             For k = 0 To DtAccount.Tables("T_DIR_ACCOUNT").Rows.Count - 1
                 dtr = DtAccount.Tables("T_DIR_ACCOUNT").Rows(k)
-                a = dtr("NAME").ToString
-                c = dtr("flg").ToString
+                strName = dtr("NAME").ToString
+                strFlg = dtr("flg").ToString
                 ' Only "1" is checked. Any other value is unchecked.
-                If c = "1" Then
-                    b = True
+                If strFlg = "1" Then
+                    bChecked = True
                 Else
-                    b = False
+                    bChecked = False
                 End If
-                Me.CheckedListBox1.Items.Add(a, b)
+                Me.CheckedListBox1.Items.Add(strName, bChecked)
             Next
 
         End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim b As Boolean
-        Dim d, k As Integer
-        Dim a, c As String
+        Dim k As Integer
+        Dim strStatus As String
         Dim dtr As DataRow
-        Dim strUserId, strFlg As String
         For k = 0 To DtAccount.Tables("T_DIR_ACCOUNT").Rows.Count - 1
             dtr = DtAccount.Tables("T_DIR_ACCOUNT").Rows(k)
-            strUserId = dtr("USER_ID").ToString
-            c = dtr("NAME").ToString
-            strFlg = dtr("flg").ToString
             dtr.BeginEdit()
-            If strFlg = "1" Then
-                b = True
-            Else
-                b = False
-            End If
             ' Item k must be the row k that Load added, so the list and table order must stay in
             ' step. Indeterminate also counts as joined.
-            If Me.CheckedListBox1.GetItemCheckState(k) <> 0 Then
+            If Me.CheckedListBox1.GetItemCheckState(k) <> CheckState.Unchecked Then
                 dtr("flg") = "1"
             Else
                 dtr("flg") = "0"
             End If
             dtr.EndEdit()
         Next
-        a = ws.SetDirAccount(strDirId, DtAccount)
-        If a.IndexOf("Error") <> -1 Then
+        strStatus = ws.SetDirAccount(strDirId, DtAccount)
+        If strStatus.IndexOf("Error") <> -1 Then
             MsgBox("ユーザー参加の処理でエラーが起きました")
         End If
     End Sub
