@@ -78,9 +78,7 @@ Public Class FormWin
 
         Dim strStatus As String
         Dim fGuid As String = System.Guid.NewGuid.ToString
-        Dim WrName As String
         Dim writeBuf As Byte()
-        Dim readBuf As Byte()
         Dim iRead As Integer 'データ書込み用ポインタ
         Dim iCnt As Integer
         Dim fs As System.IO.FileStream
@@ -88,10 +86,9 @@ Public Class FormWin
         '一度に読み込む（書き込む）バイト数 REP用
         Dim lReadLen As Integer
         Dim iRetLen As Integer
-        Dim iLoop As Integer
         Dim dtNow As String
-        Dim iStart As Integer
-        Dim readBuf2 As Byte()
+        Dim iLast As Integer
+        Dim readBuf As Byte()
         Dim ndNow As Long
         Dim ndMax As Long
 
@@ -102,8 +99,7 @@ Public Class FormWin
             lFileLen = fs.Length()
 
             'ハードディスク容量までファイルを書き込む
-            If (Convert.ToInt32(lFileLen + iFileNow) / 1000000) <= ModuleCommon.iDiskNo Then
-            Else
+            If ((lFileLen + iFileNow) / 1000000) > ModuleCommon.iDiskNo Then
                 strStatus = "FileOver"
                 Return strStatus
             End If
@@ -113,28 +109,25 @@ Public Class FormWin
             lReadLen = lFileLen
             iRead = 0
             iCnt = 0
-            ReDim readBuf(iSize - 1)
-            iLoop = Convert.ToInt32(lFileLen \ iSize)
 
             '1000KB単位で書き込む
             ProgressBar1.Maximum = 100
             ProgressBar1.Value = 0
             Do While lReadLen > 0
                 If lReadLen > iSize Then
-                    iStart = iSize - 1
+                    iLast = iSize - 1
                 Else
-                    iStart = lReadLen - 1
+                    iLast = lReadLen - 1
                 End If
-                ReDim readBuf2(iStart)
+                ReDim readBuf(iLast)
                 'ファイル読み込み
                 fs.Seek(iRead, IO.SeekOrigin.Begin)
-                iRetLen = fs.Read(readBuf2, 0, iStart + 1)
-                writeBuf = ModuleCommon.EncryptByte(readBuf2)
+                iRetLen = fs.Read(readBuf, 0, iLast + 1)
+                writeBuf = ModuleCommon.EncryptByte(readBuf)
                 iRead += iRetLen
                 lReadLen -= iRetLen
                 '日時を暗号化
-                dtNow = Cryption.EncryptString(Now.ToString, ModuleCommon.OrgID.ToString)
-                WrName = wsf.Url
+                dtNow = Cryption.EncryptString(Now.ToString, ModuleCommon.OrgID)
                 ' Chunk names are the upload GUID plus a zero-based index; btFileRead_Click
                 ' fetches them back as FILE_ID plus "0" to count minus 1, so this naming and the
                 ' count passed to SetFileData must stay in step.
@@ -142,9 +135,8 @@ Public Class FormWin
                 If strStatus <> "" Then
                     Throw New Exception("ファイルサーバーへの書き込みに失敗しました！" & strStatus)
 
-                Else
                 End If
-                readBuf2 = Nothing
+                readBuf = Nothing
                 iCnt += 1
                 ndNow = iRead \ 1000
                 ndMax = lFileLen \ 1000
@@ -219,14 +211,11 @@ Public Class FormWin
         Dim iLen As Integer
         Dim iTotal As Integer
         Dim byteBuf As Byte()
-        Dim byteBuf2 As Byte()
         Dim ReadBuf() As Byte
-        Dim iRetLen As Integer
         Dim FileName As String = ""
         Dim fId As String = ""
         Dim fPath As String
         Dim fNumber As Integer
-        Dim fLen As Integer
 
         If ws.GetSession <> "" Then
             MessageBox.Show("セッションが切断されています。ログインしてください", "Session Error")
@@ -237,7 +226,6 @@ Public Class FormWin
         'FILE_ID,IDF_NO,FILE_LENGHで抽出
         For i As Integer = 0 To dRows.Length - 1
             FileName = dRows(i)("FILE_NAME").ToString
-            fLen = dRows(i)("FILE_LENGTH")
             fId = dRows(i)("FILE_ID").ToString
             fNumber = dRows(i)("FILE_NO")
         Next
@@ -263,9 +251,6 @@ Public Class FormWin
         FileName = System.IO.Path.GetFileName(fPath)
         fPath = System.IO.Path.GetFullPath(fPath)   'パスを取得する
 
-        iRetLen = 1000 * 1024
-        ReDim byteBuf(iRetLen)
-        ReDim byteBuf2(iRetLen)
         iTotal = 0 '読み込んだデータの長さ
 
         Dim fs2 As System.IO.FileStream
@@ -313,7 +298,7 @@ Public Class FormWin
             Exit Sub
         Finally
             If Not fs2 Is Nothing Then
-                DirectCast(fs2, IDisposable).Dispose()
+                fs2.Dispose()
             End If
         End Try
 
@@ -333,7 +318,6 @@ Public Class FormWin
 
     Private Sub FormWin_Load(ByVal sender As System.Object, _
                              ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim strWSName As String
         Dim strPath As String
 
         lblStatus.Text = ""
@@ -345,7 +329,6 @@ Public Class FormWin
         ModuleCommon.ProjectId = ""
         ModuleCommon.DirectoryId = ""
         ModuleCommon.FileId = ""
-        strWSName = ws.Url
 
         'ファイルデータセット取得
         ModuleCommon.DtFile = ws.GetFileData(ModuleCommon.ProjectId, ModuleCommon.DirectoryId, ModuleCommon.FileId)
@@ -424,8 +407,6 @@ Public Class FormWin
     'データ使用率バー
     Private Sub BarSet()
         Dim iTotal As Integer
-        Dim iNodata As Integer
-        Dim iDisk As Integer
 
         Dim strNodata As String
         ' An empty total is read as zero bytes.
@@ -439,10 +420,6 @@ Public Class FormWin
         ' check, so BarSet must run before any upload.
         iFileNow = iTotal
         lblDisk.Text = "容量:" & (iTotal / 1000000).ToString("#.") & "/" & ModuleCommon.iDiskNo.ToString & "MB"
-
-        iNodata = iTotal / 10000
-        iDisk = ModuleCommon.iDiskNo * 1000
-        iNodata = iNodata / iDisk
 
         ' Gives percent of quota: 45,000,000 bytes with iDiskNo = 100 is 4500 \ 100 = 45. iDiskNo
         ' must be above zero, and usage above the quota gives a value over Maximum 100, which
@@ -470,7 +447,7 @@ Public Class FormWin
     Private Sub DataToListbox()
         Dim dr As DataRow
         Dim i As Integer
-        Dim strDirPath As String
+        Dim strDirId As String
         Dim iSel As Integer = 0
 
         ComboBox1.Items.Clear()
@@ -478,16 +455,15 @@ Public Class FormWin
         For i = 0 To ModuleCommon.DtFile.Tables("T_PROJECT").Rows.Count - 1
             dr = ModuleCommon.DtFile.Tables("T_PROJECT").Rows(i)
             ComboBox1.Items.Insert(i + 1, dr("PROJECT_NAME").ToString)
-            strDirPath = dr("PROJECT_ID").ToString
-            If strDirPath = ModuleCommon.ProjectId Then iSel = i + 1
+            If dr("PROJECT_ID").ToString = ModuleCommon.ProjectId Then iSel = i + 1
         Next
-        strDirPath = ModuleCommon.DirectoryId
+        strDirId = ModuleCommon.DirectoryId
         Dim strLabel As String = lblDirPath.Text
         ' Setting SelectedIndex raises ComboBox1_SelectedIndexChanged, which chooses the current
         ' project again or, for the prompt, clears DirectoryId and ProjectId, so DirectoryId and
         ' its path label are saved before and restored after it.
         ComboBox1.SelectedIndex = iSel
-        ModuleCommon.DirectoryId = strDirPath
+        ModuleCommon.DirectoryId = strDirId
         lblDirPath.Text = strLabel
     End Sub
 
@@ -531,8 +507,7 @@ Public Class FormWin
     'クリックされたのがデータディレクトリであるならばディレクトリIdを記入
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, _
                                       ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
-        Dim pId As String
-        Dim Dir As String
+        Dim strDirId As String
 
         ' Unknown is the action for selections made by code, so only user selections change the
         ' current directory.
@@ -540,15 +515,13 @@ Public Class FormWin
             Exit Sub
         End If
 
-        pId = e.Node.Name
-        Dir = e.Node.Text
-        pId = e.Node.Name
+        strDirId = e.Node.Name
 
-        ModuleCommon.DirectoryId = pId
+        ModuleCommon.DirectoryId = strDirId
         FullPath = e.Node.FullPath
         lblDirPath.Text = FullPath
         'FileView更新
-        ListViewSet(pId)
+        ListViewSet(strDirId)
 
     End Sub
 
@@ -564,9 +537,9 @@ Public Class FormWin
         ListView1.Columns.Add("更新日", 150)
         ListView1.Columns.Add("ID", 250)
         For i As Integer = 0 To Rows.Length - 1
-            Dim Dir As String = Rows(i)("FILE_NAME").ToString
+            Dim strFileName As String = Rows(i)("FILE_NAME").ToString
             'リストビューアイテムを作成する
-            Dim item As New ListViewItem(Dir)
+            Dim item As New ListViewItem(strFileName)
             'リストビューサブアイテムを追加する
             item.SubItems.Add(Rows(i)("FILE_LENGTH").ToString)
             item.SubItems.Add(Rows(i)("CREATE_USER_NAME").ToString)
@@ -582,22 +555,22 @@ Public Class FormWin
                                                ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         Dim lc As ListView.SelectedListViewItemCollection
         Dim item As ListViewItem
-        Dim pId As String = ""
-        Dim Dir As String = ""
+        Dim strFileId As String = ""
+        Dim strFileName As String = ""
 
         lc = ListView1.SelectedItems
 
         For Each item In lc
             ' SubItems(4) is the ID column in the order ListViewSet adds them; with nothing
-            ' selected pId stays "" and the file selection is cleared, and with several selected
-            ' the last one wins.
-            pId = item.SubItems(4).Text
-            Dir = item.SubItems(0).Text
+            ' selected strFileId stays "" and the file selection is cleared, and with several
+            ' selected the last one wins.
+            strFileId = item.SubItems(4).Text
+            strFileName = item.SubItems(0).Text
         Next
 
         '現在選択しているファイルID
-        ModuleCommon.FileId = pId
-        lblDirPath.Text = FullPath & "\" & Dir
+        ModuleCommon.FileId = strFileId
+        lblDirPath.Text = FullPath & "\" & strFileName
 
     End Sub
     'ログオフ
@@ -620,14 +593,10 @@ Public Class FormWin
         Dim Rows() As DataRow
         Rows = ModuleCommon.DtFile.Tables("T_DIR_FILE").Select("FILE_ID like '" & ModuleCommon.FileId & "'")
         Dim strStatus As String
-        Dim FileName As String = ""
         Dim fId As String = ""
         Dim fNumber As Integer
-        Dim fLen As Integer
 
         For i As Integer = 0 To Rows.Length - 1
-            FileName = Rows(i)("FILE_NAME").ToString
-            fLen = Rows(i)("FILE_LENGTH")
             fId = Rows(i)("FILE_ID").ToString
             fNumber = Rows(i)("FILE_NO")
         Next
