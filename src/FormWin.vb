@@ -376,9 +376,9 @@ Public Class FormWin
         ' the columns but keeps the sorter.
         ListView1.ListViewItemSorter = listViewItemSorter
 
-        ' DataToTreeView and DataToListbox put DirectoryId back, so the check below sees the
+        ' DataToTreeView and DataToComboBox put DirectoryId back, so the check below sees the
         ' user's selection, none at load.
-        DataToListbox()
+        DataToComboBox()
         'FileView更新
         If ModuleCommon.DirectoryId <> "" Then
             ListViewSet(ModuleCommon.DirectoryId)
@@ -444,7 +444,7 @@ Public Class FormWin
     End Sub
 
     'プロジェクト選択コンボボックスの表示
-    Private Sub DataToListbox()
+    Private Sub DataToComboBox()
         Dim dr As DataRow
         Dim i As Integer
         Dim strDirId As String
@@ -681,7 +681,7 @@ Public Class FormWin
             'ツリービュー設定
             DataToTreeView()
             'プロジェクトリスト更新
-            DataToListbox()
+            DataToComboBox()
             'FileView更新
             If ModuleCommon.DirectoryId <> "" Then
                 ListViewSet(ModuleCommon.DirectoryId)
@@ -745,7 +745,7 @@ Public Class FormWin
 
         f.ShowDialog()
         'プロジェクトリスト更新
-        DataToListbox()
+        DataToComboBox()
         If ModuleCommon.DirectoryId <> "" Then
             'FileView更新
             ListViewSet(ModuleCommon.DirectoryId)
