@@ -38,10 +38,10 @@ Public Class FormUserInfo
 
 
     Private Sub btDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDel.Click
-        Dim strName As String
+        Dim strStatus As String
         Dim strUserId As String
         Dim i As Integer
-        Dim RHist As DataRow
+        Dim dr As DataRow
         i = ComboBox1.SelectedIndex
         ' With no selection, for example only the prompt text showing, the index is -1 and nothing
         ' is deleted.
@@ -51,11 +51,10 @@ Public Class FormUserInfo
         ' The combo index doubles as the row index, because ComboSet adds exactly one item per row
         ' in table order. This only holds while DtAccount is the same data set that filled the
         ' list.
-        RHist = DtAccount.Tables("T_DIR_ACCOUNT").Rows(i)
-        strName = RHist("NAME").ToString
-        strUserId = RHist("USER_ID").ToString
-        strName = ws.DelAccount(strUserId)
-        If strName.IndexOf("Error") <> -1 Then
+        dr = DtAccount.Tables("T_DIR_ACCOUNT").Rows(i)
+        strUserId = dr("USER_ID").ToString
+        strStatus = ws.DelAccount(strUserId)
+        If strStatus.IndexOf("Error") <> -1 Then
             MsgBox("ユーザ削除でエラーが起きました！")
         Else
             Call ComboSet()
@@ -69,17 +68,15 @@ Public Class FormUserInfo
     '------------------------------------------------------------------------------------------------------------
     Private Sub ComboSet()
         Dim i As Integer
-        Dim RHist As DataRow
+        Dim dr As DataRow
         Dim strName As String
-        Dim strUserId As String
         DtAccount = ws.GetDirAccount("")
         ' The list is cleared before refilling so that entries don't pile up and each index still
         ' matches its row.
         ComboBox1.Items.Clear()
         For i = 0 To DtAccount.Tables("T_DIR_ACCOUNT").Rows.Count - 1
-            RHist = DtAccount.Tables("T_DIR_ACCOUNT").Rows(i)
-            strName = RHist("NAME").ToString
-            strUserId = RHist("USER_ID").ToString
+            dr = DtAccount.Tables("T_DIR_ACCOUNT").Rows(i)
+            strName = dr("NAME").ToString
             ComboBox1.Items.Add(strName)
         Next
 
