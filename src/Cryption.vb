@@ -10,7 +10,6 @@ Class Cryption
         '-----MD5加密-----
         Dim Result() As Byte
         Dim Output As StringBuilder
-        Dim strKey As String = "<1896.697170952@dbc.mtview.ca.us>tanstaaf"
 
         Dim md5 As New MD5CryptoServiceProvider
 
@@ -28,7 +27,6 @@ Class Cryption
 
     Public Shared Function EncryptString(ByVal str As String, ByVal key As String) As String
         Dim byKey() As Byte
-        Dim byIV() As Byte
         Dim inputByteArray() As Byte
         inputByteArray = Encoding.UTF8.GetBytes(str)
         Dim des As New DESCryptoServiceProvider
@@ -50,7 +48,6 @@ Class Cryption
     Public Shared Function DecryptString(ByVal str As String, ByVal key As String) As String
         Dim inputByteArray() As Byte
         Dim byKey() As Byte
-        Dim byIV() As Byte
         Dim des As New DESCryptoServiceProvider
         byKey = System.Text.Encoding.UTF8.GetBytes(key)
         des.Key = ResizeBytesArray(byKey, des.Key.Length)
@@ -61,11 +58,11 @@ Class Cryption
         Dim cst As CryptoStream
         cst = New CryptoStream(ms, des.CreateDecryptor(), CryptoStreamMode.Read)
         Dim sr As New StreamReader(cst, System.Text.Encoding.UTF8)
-        Dim sss As String = sr.ReadToEnd()
+        Dim strResult As String = sr.ReadToEnd()
         sr.Close()
         cst.Close()
         ms.Close()
-        Return sss
+        Return strResult
 
     End Function
 
