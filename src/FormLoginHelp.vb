@@ -117,7 +117,7 @@ Public Class FormLoginHelp
         Dim SubKeyName As String
         Dim OrgName As String
         Dim i As Integer
-        Dim aryername() As String
+        Dim arySubKeyName() As String
 
 
         Me.CbxCompany.Items.Clear()
@@ -130,10 +130,10 @@ Public Class FormLoginHelp
         ' If the section does not exist, OpenSubKey returns Nothing and this call throws, so the
         ' method returns 0 with no placeholder and the button state unchanged.
         Try
-            aryername = currentUser.GetSubKeyNames
+            arySubKeyName = currentUser.GetSubKeyNames
             currentUser.Close()
             ' Sorted as Windows lists them; Mono keeps folder order.
-            Array.Sort(aryername)
+            Array.Sort(arySubKeyName)
         Catch ex As Exception
             Return 0
         End Try
@@ -141,8 +141,8 @@ Public Class FormLoginHelp
         ' SelectedIndex to 0 below changes nothing.
         Me.CbxCompany.Items.Add("選択してください")
 
-        For i = 0 To aryername.Length - 1
-            SubKeyName = aryername(i).ToString
+        For i = 0 To arySubKeyName.Length - 1
+            SubKeyName = arySubKeyName(i).ToString
             If SubKeyName <> "User" Then
                 ' FirstOrgID is the first organization listed, whether or not "User" comes first.
                 If FirstOrgID = "" Then FirstOrgID = SubKeyName

@@ -21,7 +21,6 @@ Public Class FormOrganization
 
         Dim ds As New DataSet
         Dim tb As DataRow
-        Dim d As DataSet = New DataSet
 
         ds = wsr.GetCompanyInfo(OrgID)
 
