@@ -510,8 +510,10 @@ Public Class FormWin
         Dim strDirId As String
 
         ' Unknown is the action for selections made by code, so only user selections change the
-        ' current directory.
+        ' current directory. The tree selects its first node itself when it takes the focus; that
+        ' selection is undone, so a click on that node is a new selection.
         If e.Action = TreeViewAction.Unknown Then
+            TreeView1.SelectedNode = Nothing
             Exit Sub
         End If
 

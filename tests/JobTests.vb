@@ -128,6 +128,16 @@ Public Class JobTests
                 Assert.Equal(before + 1500, CLng(DtFile.Tables("FILELENGTH").Rows(0)(0)))
                 win.ComboBox1.SelectedIndex = 0
                 Answer(Sub() win.btFileUp.PerformClick(), Says("ディレクトリが選択されていません"))
+                ' With nothing chosen, as at start, the tree takes the focus and highlights 図面 itself;
+                ' a click on it chooses it.
+                win.TreeView1.Focus()
+                Dim drawings As Drawing.Rectangle = win.TreeView1.Nodes(0).Bounds
+                Dim click As New MouseEventArgs(MouseButtons.Left, 1, drawings.X + 2, drawings.Y + 2, 0)
+                Raise(win.TreeView1, "OnMouseDown", click)
+                Raise(win.TreeView1, "OnMouseUp", click)
+                Assert.Equal("図面", win.lblDirPath.Text)
+                Upload(win, NewFile("site.dwg", 10))
+                Assert.Contains("site.dwg", FileNames(win))
             End Sub)
     End Sub
 
